@@ -10,7 +10,7 @@ Public Class PageTests
 		Assert.Contains(" Pending Access Requests</div>", page)
 		Dim sprite As Match = Regex.Match(page, "<style type=""text/css"">[^<]*background-image: url\('([^']+)'\);")
 		Assert.True(sprite.Success)
-		Using response As HttpResponseMessage = New HttpClient().GetAsync(New Uri(New Uri(PageUrl), WebUtility.HtmlDecode(sprite.Groups(1).Value))).Result
+		Using response As HttpResponseMessage = Client.GetAsync(New Uri(New Uri(PageUrl), WebUtility.HtmlDecode(sprite.Groups(1).Value))).Result
 			Assert.Equal("image/png", response.Content.Headers.ContentType.MediaType)
 		End Using
 		For Each loaded As String In {"/App_JScript/jquery-1.9.1.min.js", "/App_JScript/cs_library-8000.min.js", "/App_Themes/stylesheet-8000.css", "/images/black-request-access-16.png"}

@@ -6,7 +6,7 @@ Imports System.IO
 Public Module Site
 	Public Const PageUrl As String = "http://127.0.0.1:8080/passwords/shared/viewpendingaccessrequests.aspx"
 
-	Private ReadOnly Client As New HttpClient()
+	Public ReadOnly Client As New HttpClient()
 	Private ReadOnly ConnectionString As String = XDocument.Load(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "web.config")).
 		Descendants("add").First(Function(entry) entry.@name = "Security").@connectionString
 
