@@ -99,23 +99,18 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
         Head1 = head
         head.ID = "Head1"
         Dim stylesheetLink As HtmlLink = __BuildControl__control2()
-        Dim menuStylesheetLink As HtmlLink
-        Dim pageTitle As HtmlTitle
-        Dim headLiteral As Literal
-        Dim skinCodeBlock As Telerik.Web.UI.RadCodeBlock
-        Dim scriptCodeBlock As Telerik.Web.UI.RadCodeBlock
         Dim parser As IParserAccessor = head
         parser.AddParsedSubObject(stylesheetLink)
-        menuStylesheetLink = __BuildControl__control3()
+        Dim menuStylesheetLink As HtmlLink = __BuildControl__control3()
         parser.AddParsedSubObject(menuStylesheetLink)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/jquery-1.9.1.min.js""></script>" & vbCrLf & "<script type=""text/javascript"" src=""/App_JScript/cs_library-8000.min.js""></script>" & vbCrLf & vbCrLf))
-        pageTitle = __BuildControl__control4()
+        Dim pageTitle As HtmlTitle = __BuildControl__control4()
         parser.AddParsedSubObject(pageTitle)
-        headLiteral = __BuildControllitHead()
+        Dim headLiteral As Literal = __BuildControllitHead()
         parser.AddParsedSubObject(headLiteral)
-        skinCodeBlock = __BuildControl__control5()
+        Dim skinCodeBlock As Telerik.Web.UI.RadCodeBlock = __BuildControl__control5()
         parser.AddParsedSubObject(skinCodeBlock)
-        scriptCodeBlock = __BuildControlRadCodeBlock1()
+        Dim scriptCodeBlock As Telerik.Web.UI.RadCodeBlock = __BuildControlRadCodeBlock1()
         parser.AddParsedSubObject(scriptCodeBlock)
         Return head
     End Function
@@ -299,10 +294,9 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control21(ByVal __ctrl As Control)
-        Dim button As LinkButton
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
-        button = __BuildControl__control22()
+        Dim button As LinkButton = __BuildControl__control22()
         parser.AddParsedSubObject(button)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        "))
     End Sub
@@ -363,13 +357,11 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control26(ByVal __ctrl As Control)
-        Dim img As Image
-        Dim literal As DataBoundLiteralControl
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "            "))
-        img = __BuildControl__control27()
+        Dim img As Image = __BuildControl__control27()
         parser.AddParsedSubObject(img)
-        literal = __BuildControl__control28()
+        Dim literal As DataBoundLiteralControl = __BuildControl__control28()
         parser.AddParsedSubObject(literal)
     End Sub
 
@@ -696,8 +688,6 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     Private Sub __BuildControl__control14(ByVal __ctrl As Telerik.Web.UI.GridColumnCollection)
         Dim accessRequestIDColumn As Telerik.Web.UI.GridTemplateColumn = __BuildControl__control15()
         __ctrl.Add(accessRequestIDColumn)
-        Dim modifyColumn As Telerik.Web.UI.GridTemplateColumn
-        Dim adminColumn As Telerik.Web.UI.GridTemplateColumn
         Dim accessDateColumn As Telerik.Web.UI.GridDateTimeColumn = __BuildControl__control19()
         __ctrl.Add(accessDateColumn)
         Dim userColumn As Telerik.Web.UI.GridTemplateColumn = __BuildControl__control20()
@@ -714,9 +704,9 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
         __ctrl.Add(reasonColumn)
         Dim viewColumn As Telerik.Web.UI.GridTemplateColumn = __BuildControl__control45()
         __ctrl.Add(viewColumn)
-        modifyColumn = __BuildControl__control49()
+        Dim modifyColumn As Telerik.Web.UI.GridTemplateColumn = __BuildControl__control49()
         __ctrl.Add(modifyColumn)
-        adminColumn = __BuildControl__control53()
+        Dim adminColumn As Telerik.Web.UI.GridTemplateColumn = __BuildControl__control53()
         __ctrl.Add(adminColumn)
     End Sub
 
@@ -805,19 +795,16 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
         MainPanel = panel
         panel.ApplyStyleSheetSkin(Me)
         panel.ID = "MainPanel"
-        Dim titleImage As Image
-        Dim grid As Telerik.Web.UI.RadGrid
-        Dim parser As IParserAccessor
         panel.Width = New Unit(100.0, UnitType.Percentage)
         panel.Height = New Unit(100.0, UnitType.Percentage)
         panel.CssClass = "mainPanel"
         CType(panel, IAttributeAccessor).SetAttribute("style", "overflow: auto;")
-        parser = panel
+        Dim parser As IParserAccessor = panel
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "        <div id=""innerPageContainer"" class=""innerPageContainer"" style=""overflow: visible;"">" & vbCrLf & "            <div id=""paddingContainer"" class=""paddingContainer"">" & vbCrLf & "         <div class=""title"">"))
-        titleImage = __BuildControlImage2()
+        Dim titleImage As Image = __BuildControlImage2()
         parser.AddParsedSubObject(titleImage)
         parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(789, 442, True))
-        grid = __BuildControlRadGrid1()
+        Dim grid As Telerik.Web.UI.RadGrid = __BuildControlRadGrid1()
         parser.AddParsedSubObject(grid)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    </div>" & vbCrLf & "            </div>" & vbCrLf & "        "))
         Return panel
@@ -837,22 +824,18 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
         Dim form As HtmlForm = New HtmlForm()
         form1 = form
         form.ID = "form1"
-        Dim scriptManager As Telerik.Web.UI.RadScriptManager
-        Dim ajaxManager As Telerik.Web.UI.RadAjaxManager
-        Dim panel As Telerik.Web.UI.RadAjaxPanel
-        Dim popUp As HtmlGenericControl
         Dim parser As IParserAccessor = form
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-        scriptManager = __BuildControlRadScriptManager1()
+        Dim scriptManager As Telerik.Web.UI.RadScriptManager = __BuildControlRadScriptManager1()
         parser.AddParsedSubObject(scriptManager)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
-        ajaxManager = __BuildControlRadAjaxManager1()
+        Dim ajaxManager As Telerik.Web.UI.RadAjaxManager = __BuildControlRadAjaxManager1()
         parser.AddParsedSubObject(ajaxManager)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "     <div id=""outerPageContainer"" class=""outerPageContainer"">" & vbCrLf & "        "))
-        panel = __BuildControlMainPanel()
+        Dim panel As Telerik.Web.UI.RadAjaxPanel = __BuildControlMainPanel()
         parser.AddParsedSubObject(panel)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    </div>" & vbCrLf & "    "))
-        popUp = __BuildControlPopUpMessage()
+        Dim popUp As HtmlGenericControl = __BuildControlPopUpMessage()
         parser.AddParsedSubObject(popUp)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "    "))
         Return form
@@ -862,14 +845,12 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     Private Sub __BuildControlTree(ByVal __ctrl As passwords_shared_viewpendingaccessrequests_aspx)
         __ctrl.ViewStateEncryptionMode = ViewStateEncryptionMode.Always
         InitializeCulture()
-        Dim head As HtmlHead
-        Dim form As HtmlForm
         Dim parser As IParserAccessor = __ctrl
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & vbCrLf & "<!DOCTYPE html>" & vbCrLf & vbCrLf & "<html xmlns=""http://www.w3.org/1999/xhtml"">" & vbCrLf))
-        head = __BuildControlHead1()
+        Dim head As HtmlHead = __BuildControlHead1()
         parser.AddParsedSubObject(head)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<body>" & vbCrLf & "    "))
-        form = __BuildControlform1()
+        Dim form As HtmlForm = __BuildControlform1()
         parser.AddParsedSubObject(form)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf))
     End Sub
