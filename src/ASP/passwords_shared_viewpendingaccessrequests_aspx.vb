@@ -207,9 +207,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control17(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(Me.Eval("AccessRequestID"), CultureInfo.CurrentCulture))
     End Sub
 
@@ -263,9 +261,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control23(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("UserName")), CultureInfo.CurrentCulture))
         target.SetDataBoundString(1, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("UserID")), CultureInfo.CurrentCulture))
     End Sub
@@ -286,9 +282,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBinding__control22(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As LinkButton = CType(sender, LinkButton)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.CommandArgument = Convert.ToString(String.Format("{0}", Me.Eval("AccessRequestID")), CultureInfo.CurrentCulture)
     End Sub
 
@@ -332,9 +326,8 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBinding__control27(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As Image = CType(sender, Image)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
+        Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.ImageUrl = Convert.ToString(IIf(HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "ImageFileName").ToString()) <> "", "~/images/lookupimages/" & HttpUtility.HtmlEncode(DataBinder.Eval(Container.DataItem, "ImageFileName").ToString()), "~/images/bullet_key.png"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -349,9 +342,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control28(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("TreePath")), CultureInfo.CurrentCulture))
     End Sub
 
@@ -388,9 +379,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control31(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Title")), CultureInfo.CurrentCulture))
     End Sub
 
@@ -428,9 +417,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control35(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("PasswordUserName")), CultureInfo.CurrentCulture))
     End Sub
 
@@ -468,9 +455,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control39(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Description")), CultureInfo.CurrentCulture))
     End Sub
 
@@ -508,9 +493,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBind__control43(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Reason")), CultureInfo.CurrentCulture))
     End Sub
 
@@ -553,9 +536,8 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBinding__control47(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As Image = CType(sender, Image)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
+        Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(Container.DataItem, "Permissions") = "V", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -601,9 +583,8 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBinding__control51(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As Image = CType(sender, Image)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
+        Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(Container.DataItem, "Permissions") = "M", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
     End Sub
 
@@ -649,9 +630,8 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
     End Function
 
     Public Sub __DataBinding__control55(ByVal sender As Object, ByVal e As EventArgs)
-        Dim Container As Telerik.Web.UI.GridItem
         Dim target As Image = CType(sender, Image)
-        Container = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
+        Dim Container As Telerik.Web.UI.GridItem = CType(target.BindingContainer, Telerik.Web.UI.GridItem)
         target.ImageUrl = Convert.ToString(IIf(DataBinder.Eval(Container.DataItem, "Permissions") = "A", "/images/yes.png", "~/images/spacer.gif"), CultureInfo.CurrentCulture)
     End Sub
 
