@@ -262,8 +262,8 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control23(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("UserName")), CultureInfo.CurrentCulture))
-        target.SetDataBoundString(1, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("UserID")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("UserName")))
+        target.SetDataBoundString(1, HttpUtility.HtmlEncode(Me.Eval("UserID")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -283,7 +283,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBinding__control22(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As LinkButton = CType(sender, LinkButton)
-        target.CommandArgument = Convert.ToString(String.Format("{0}", Me.Eval("AccessRequestID")), CultureInfo.CurrentCulture)
+        target.CommandArgument = String.Format("{0}", Me.Eval("AccessRequestID"))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -343,7 +343,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control28(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("TreePath")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("TreePath")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -380,7 +380,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control31(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Title")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("Title")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -418,7 +418,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control35(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("PasswordUserName")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("PasswordUserName")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -456,7 +456,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control39(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Description")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("Description")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -494,7 +494,7 @@ Public Class passwords_shared_viewpendingaccessrequests_aspx
 
     Public Sub __DataBind__control43(ByVal sender As Object, ByVal e As EventArgs)
         Dim target As DataBoundLiteralControl = CType(sender, DataBoundLiteralControl)
-        target.SetDataBoundString(0, Convert.ToString(HttpUtility.HtmlEncode(Me.Eval("Reason")), CultureInfo.CurrentCulture))
+        target.SetDataBoundString(0, HttpUtility.HtmlEncode(Me.Eval("Reason")))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
